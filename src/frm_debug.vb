@@ -34,6 +34,7 @@ Public Class frm_debug
         rtbx_net_debug.Text = c_main.c_logs_network
         rtbx_serial.Text = c_main.c_logs_serial
         rtbx_update.Text = c_main.c_logs_update
+        rtbx_gameInfos.Text = c_main.c_logs_game
     End Sub
 
 #End Region

@@ -102,16 +102,15 @@ Public Class frm_gamedir
     ''' <remarks></remarks>
     Private Sub bw_move_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw_move.DoWork
 
-        'Create New Directory
-        If Not IO.Directory.Exists(My.Settings.Gamedir) Then
-            IO.Directory.CreateDirectory(My.Settings.Gamedir)
-        End If
-
         'Move Files, If there were already any
         If Not old_dir = "" Then
-            ' Moves the whole previous folder to the new path. It is skipped when no folder had
-            ' been saved before.
+            ' Moves the whole previous folder to the new path, which must not exist yet. It is
+            ' skipped when no folder had been saved before.
             IO.Directory.Move(old_dir, My.Settings.Gamedir)
+
+        'Else Create New Directory
+        ElseIf Not IO.Directory.Exists(My.Settings.Gamedir) Then
+            IO.Directory.CreateDirectory(My.Settings.Gamedir)
         End If
 
     End Sub
