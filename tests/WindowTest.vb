@@ -67,13 +67,6 @@ Public MustInherit Class WindowTest
     End Function
 
     ''' <summary>
-    ''' Answers a message box with one of its buttons.
-    ''' </summary>
-    Protected Shared Sub Answer(ByVal pBox As Form, ByVal pButton As String)
-        pBox.Controls.OfType(Of Button)().First(Function(b) b.Text = pButton).PerformClick()
-    End Sub
-
-    ''' <summary>
     ''' Starts the main window with pArgs and a saved game folder, so it asks for none.
     ''' </summary>
     Friend Function ShowMain(ParamArray pArgs As String()) As BrilaZo.frm_main

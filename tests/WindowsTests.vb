@@ -120,7 +120,8 @@ Public Class DebugSettingsTests
         Dim src = IO.Path.Combine(Folder, "Src")
         IO.Directory.CreateDirectory(IO.Path.Combine(src, "Maps"))
         Dim debug = OpenDebug(ShowMain("debug"))
-        Dim box = OnModal(Sub(b) Answer(b, pAnswer), AddressOf debug.bnt_clear.PerformClick)
+        Dim box = OnModal(Sub(b) b.Controls.OfType(Of Button)().First(Function(c) c.Text = pAnswer).PerformClick(),
+                          AddressOf debug.bnt_clear.PerformClick)
         Assert.Equal("Deleting", box.Text)
         Assert.Equal(pKept, IO.Directory.Exists(src))
     End Sub
