@@ -92,12 +92,17 @@ Public Class IniFile
                         End If
                         val = substr(i)
                         'nettoyage de la valeur
-                        If val.Substring(0, 1) = " " Then
-                            val = val.Remove(0, 2)
+                        If val.Trim = "" Then
+                            ' An empty item, as a trailing comma or () gives, stays empty.
+                            val = ""
                         Else
-                            val = val.Remove(0, 1)
+                            If val.Substring(0, 1) = " " Then
+                                val = val.Remove(0, 2)
+                            Else
+                                val = val.Remove(0, 1)
+                            End If
+                            val = val.Remove(val.Count - 1, 1)
                         End If
-                        val = val.Remove(val.Count - 1, 1)
                         readValues(i) = val
                     Next
                     Exit For
@@ -167,10 +172,8 @@ Public Class IniFile
         Dim oSubRegex As Regex = New Regex(oSubPattern)
         oSubval = oSubRegex.Replace(oVar, pValue)
 
-        ' The matched text is reused as a pattern, so its parentheses are escaped to match
-        ' literally.
-        Dim oSubvar As String = oVar.Replace("(", "\(")
-        oSubvar = oSubvar.Replace(")", "\)")
+        ' The matched text is reused as a pattern, so it is escaped to match literally.
+        Dim oSubvar As String = Regex.Escape(oVar)
 
         Dim oSecRegex As Regex = New Regex(oSubvar)
         c_alllines = oSecRegex.Replace(c_alllines, oSubval)
@@ -205,8 +208,7 @@ Public Class IniFile
         Dim oSubRegex As Regex = New Regex("""([A-Z]{1})""")
         oSubval = oSubRegex.Replace(oVar, oSubPattern)
 
-        Dim oSubvar As String = oVar.Replace("(", "\(")
-        oSubvar = oSubvar.Replace(")", "\)")
+        Dim oSubvar As String = Regex.Escape(oVar)
         Dim oSecRegex As Regex = New Regex(oSubvar)
         c_alllines = oSecRegex.Replace(c_alllines, oSubval)
 
@@ -239,8 +241,7 @@ Public Class IniFile
         Dim oSubRegex As Regex = New Regex("Command=""([A-Za-z_]*)""")
         oSubval = oSubRegex.Replace(oVar, oSubPattern)
 
-        Dim oSubvar As String = oVar.Replace("(", "\(")
-        oSubvar = oSubvar.Replace(")", "\)")
+        Dim oSubvar As String = Regex.Escape(oVar)
         Dim oSecRegex As Regex = New Regex(oSubvar)
         c_alllines = oSecRegex.Replace(c_alllines, oSubval)
 

@@ -11,7 +11,7 @@ Public Class Serialise
     Sub New()
     End Sub
     ''' <summary>
-    ''' Returns the object as XML text. A failure is only shown in a message box.
+    ''' Returns the object as XML text. A failure is shown in a message box and gives "".
     ''' </summary>
     Public Function Serialise(ByVal pObjet As Object, ByVal pType As Type) As String
         'début de la sérialisation (objet champ)
@@ -24,6 +24,7 @@ Public Class Serialise
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Return ""
         End Try
         Return ofs.ToString
 
@@ -41,8 +42,11 @@ Public Class Serialise
             File.Delete(pFile)
         End If
         Dim osw As StreamWriter = New StreamWriter(pFile)
-        xs.Serialize(osw, pObjet)
-        osw.Close()
+        Try
+            xs.Serialize(osw, pObjet)
+        Finally
+            osw.Close()
+        End Try
         Return osw.ToString
     End Function
 

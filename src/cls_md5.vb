@@ -15,7 +15,7 @@ Imports System.Windows.Threading
 ''' </summary>
 Public Class cls_md5
     ''' <summary>
-    ''' One running hash takes a path piece and then the contents of each file, in the order
+    ''' One running hash takes the relative path and then the contents of each file, in the order
     ''' GetFiles returns them. The result depends on that order.
     ''' </summary>
     Private Function CreateMd5ForFolder(ByVal pPath As String)
@@ -26,7 +26,7 @@ Public Class cls_md5
             Dim currentFile = files(i)
 
             ' hash path
-            Dim relativePath As String = currentFile.Substring(pPath.Length, 1)
+            Dim relativePath As String = currentFile.Substring(pPath.Length)
             Dim pathBytes = Encoding.UTF8.GetBytes(relativePath.ToLower())
             md5.TransformBlock(pathBytes, 0, pathBytes.Length, pathBytes, 0)
 
@@ -39,6 +39,10 @@ Public Class cls_md5
                 md5.TransformBlock(contentBytes, 0, contentBytes.Length, contentBytes, 0)
             End If
         Next
+        ' An empty folder still gets the final block, the hash of nothing.
+        If files.Count = 0 Then
+            md5.TransformFinalBlock(New Byte() {}, 0, 0)
+        End If
 
         Return BitConverter.ToString(md5.Hash).Replace("-", "").ToUpper()
     End Function

@@ -46,6 +46,9 @@ Public Class frm_gamedir
     ''' <remarks></remarks>
     Private Sub bnt_submit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bnt_submit.Click
 
+        'A second OK while the files are moving waits for the first
+        If bw_move.IsBusy Then Exit Sub
+
         'Validate That the Given String isn't Empty
         If Not tbx_gamedir.Text = "" Then
 
@@ -103,10 +106,11 @@ Public Class frm_gamedir
     Private Sub bw_move_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bw_move.DoWork
 
         'Move Files, If there were already any
-        If Not old_dir = "" Then
-            ' Moves the whole previous folder to the new path, which must not exist yet. It is
-            ' skipped when no folder had been saved before.
-            IO.Directory.Move(old_dir, My.Settings.Gamedir)
+        If IO.Directory.Exists(old_dir) And Not old_dir = My.Settings.Gamedir Then
+            ' Moves the whole previous folder to the new path, into it when it exists already, as
+            ' a folder chosen with Browse does. It is skipped when there is no earlier folder or
+            ' it is the same one.
+            My.Computer.FileSystem.MoveDirectory(old_dir, My.Settings.Gamedir, True)
 
         'Else Create New Directory
         ElseIf Not IO.Directory.Exists(My.Settings.Gamedir) Then
@@ -123,8 +127,16 @@ Public Class frm_gamedir
     ''' <remarks></remarks>
     Private Sub bw_move_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bw_move.RunWorkerCompleted
         ' This runs on the thread that called RunWorkerAsync, the UI thread, so the form can be
-        ' closed here.
-        Me.Close()
+        ' closed here. After a failed move the files are still in the earlier folder, so the
+        ' setting goes back to it and the window stays open.
+        If e.Error IsNot Nothing Then
+            My.Settings.Gamedir = old_dir
+            My.Settings.Save()
+            pbx_wait.Visible = False
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical, "Error")
+        Else
+            Me.Close()
+        End If
     End Sub
 
     ''' <summary>

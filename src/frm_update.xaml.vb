@@ -19,8 +19,8 @@ Public Class frm_update
     Private app_launched As Boolean = False
     Private c_enable_beta As Boolean = False
 
-    Private Const c_launcher_repo_release As String = "http://mirror1.game.example/launcher/pc/release/"
-    Private Const c_launcher_repo_beta As String = "http://mirror1.game.example/launcher/pc/beta/"
+    Private Const c_launcher_repo_release As String = "https://mirror1.game.example/launcher/pc/release/"
+    Private Const c_launcher_repo_beta As String = "https://mirror1.game.example/launcher/pc/beta/"
 
     Public Delegate Sub Finish()
     Public Delegate Sub Report(ByVal pValue As Integer)
@@ -127,6 +127,9 @@ Public Class frm_update
 
                 'start process
                 process_update.Start()
+            Else
+                MsgBox("update error", MsgBoxStyle.Critical, "error")
+                My.Application.Shutdown()
             End If
 
             Try
@@ -277,6 +280,7 @@ Public Class frm_update
         If process_update.ExitCode <> 0 Then
             MsgBox("update error", MsgBoxStyle.Critical, "error")
             My.Application.Shutdown()
+            Exit Sub
         End If
 
         Me.process_finish.Invoke()

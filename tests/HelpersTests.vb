@@ -11,7 +11,10 @@ Public Class IniFileTests
             "[Engine]",
             "Throttle=0.100000",
             "Name=Pilot",
+            "Mode=fast+safe",
             "Maps=(""Abydos"", ""Chulak"", ""Dakara"")",
+            "Empty=()",
+            "Trailing=(""Abydos"", )",
             "Bindings=(Name=""B"",Command=""IncreaseThrottle"")",
             "Bindings=(Name=""R"",Command=""RepairMode"")"))
         c_ini = New BrilaZo.IniFile(c_file)
@@ -26,6 +29,8 @@ Public Class IniFileTests
         Assert.Equal("Pilot", c_ini.getValueByPattern("Name", Pair))
         Assert.Equal("0.100000", c_ini.getValueByPattern("^Throttle=(.*)$", Text.RegularExpressions.RegexOptions.Multiline))
         Assert.Equal({"Abydos", "Chulak", "Dakara"}, c_ini.getTablesByPattern("Maps", List))
+        Assert.Equal({""}, c_ini.getTablesByPattern("Empty", List))
+        Assert.Equal({"Abydos", ""}, c_ini.getTablesByPattern("Trailing", List))
         Assert.Equal("R", c_ini.getKeyByPattern("RepairMode"))
         Assert.Equal("IncreaseThrottle", c_ini.getKeyByName("B"))
     End Sub
@@ -33,11 +38,13 @@ Public Class IniFileTests
     <Fact>
     Public Sub ChangesAValueAndBindings_AndSavesThem()
         Assert.True(c_ini.SetValueByPattern("Throttle=[0-9.]+", "[0-9.]+", "0.5"))
+        Assert.True(c_ini.SetValueByPattern("Mode=\S+", "=\S+", "=slow"))
         Assert.True(c_ini.SetKeyByPattern("RepairMode", "T"))
         Assert.True(c_ini.SetKeyByName("B", "DecreaseThrottle"))
         c_ini.Save()
         Dim saved As New BrilaZo.IniFile(c_file)
         Assert.Equal("0.5", saved.getValueByPattern("Throttle", Pair))
+        Assert.Equal("slow", saved.getValueByPattern("Mode", Pair))
         Assert.Equal("T", saved.getKeyByPattern("RepairMode"))
         Assert.Equal("DecreaseThrottle", saved.getKeyByName("B"))
     End Sub
@@ -66,6 +73,7 @@ Public Class IniFileTests
 End Class
 
 Public Class SerialiseTests
+    Inherits WindowTest
 
     Private ReadOnly c_list As New List(Of String) From {"Abydos", "Chulak"}
     Private ReadOnly c_serialise As New BrilaZo.Serialise()
@@ -90,6 +98,30 @@ Public Class SerialiseTests
         End Using
         IO.File.Delete(file)
         Assert.Equal(c_list, back)
+    End Sub
+
+    <Fact>
+    Public Sub ATypeTheSerializerRefuses_ShowsTheErrorAndGivesNoText()
+        Dim xml As String = Nothing
+        OnModal(Sub(b) b.Close(), Sub() xml = c_serialise.Serialise(New Uri("http://localhost/"), GetType(Uri)))
+        Assert.Equal("", xml)
+    End Sub
+
+End Class
+
+Public Class Md5Tests
+
+    <Fact>
+    Public Sub FolderHash_TakesTheFileNames_AndAnEmptyFolderHasOne()
+        Dim folder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Dim hash = Function() GetType(BrilaZo.cls_md5).GetMethod("CreateMd5ForFolder", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New BrilaZo.cls_md5(), {folder})
+        IO.File.WriteAllText(IO.Path.Combine(folder, "a.ini"), "x")
+        Dim first = hash()
+        IO.File.Move(IO.Path.Combine(folder, "a.ini"), IO.Path.Combine(folder, "b.ini"))
+        Assert.NotEqual(first, hash())
+        IO.File.Delete(IO.Path.Combine(folder, "b.ini"))
+        Assert.Equal("D41D8CD98F00B204E9800998ECF8427E", hash())
+        IO.Directory.Delete(folder)
     End Sub
 
 End Class

@@ -140,17 +140,32 @@ Public Class GameDirectoryTests
         Assert.True(IO.Directory.Exists(target))
     End Sub
 
-    <Fact>
-    Public Sub Ok_MovesTheEarlierFolderWithItsFiles()
-        Dim old = IO.Path.Combine(Folder, "Old")
-        IO.Directory.CreateDirectory(old)
-        IO.File.WriteAllText(IO.Path.Combine(old, "game.ini"), "saved")
-        Settings.Gamedir = old
-        Settings.Save()
-        Dim target = IO.Path.Combine(Folder, "New")
+    ''' <summary>
+    ''' New does not exist yet; Existing does, as a folder chosen with Browse; Old is the same folder.
+    ''' </summary>
+    <Theory>
+    <InlineData("New")>
+    <InlineData("Existing")>
+    <InlineData("Old")>
+    Public Sub Ok_MovesTheEarlierFolderWithItsFiles(ByVal pTarget As String)
+        Dim old = SaveEarlierFolder()
+        IO.Directory.CreateDirectory(IO.Path.Combine(Folder, "Existing"))
+        Dim target = IO.Path.Combine(Folder, pTarget)
         Submit(target)
         Assert.Equal("saved", IO.File.ReadAllText(IO.Path.Combine(target, "game.ini")))
-        Assert.False(IO.Directory.Exists(old))
+        Assert.Equal(target = old, IO.Directory.Exists(old))
+    End Sub
+
+    <Fact>
+    Public Sub Ok_WhenTheMoveFails_ShowsTheErrorAndKeepsTheEarlierFolder()
+        Dim old = SaveEarlierFolder()
+        Dim gamedir = ShowGamedir(IO.Path.Combine(old, "Inside"))
+        Dim box = OnModal(Sub(b) b.Close(), AddressOf gamedir.bnt_submit.PerformClick)
+        Assert.Equal("Error", box.Text)
+        Assert.True(gamedir.Visible)
+        Settings.Reload()
+        Assert.Equal(old, Settings.Gamedir)
+        Assert.True(IO.File.Exists(IO.Path.Combine(old, "game.ini")))
     End Sub
 
     <Theory>
@@ -173,6 +188,18 @@ Public Class GameDirectoryTests
         Assert.Equal("C:\ProgramData\Stargate-Network", gamedir.tbx_gamedir.Text)
         Assert.Equal("", Settings.Gamedir)
     End Sub
+
+    ''' <summary>
+    ''' Saves a game folder that holds one file, and returns it.
+    ''' </summary>
+    Private Function SaveEarlierFolder() As String
+        Dim old = IO.Path.Combine(Folder, "Old")
+        IO.Directory.CreateDirectory(old)
+        IO.File.WriteAllText(IO.Path.Combine(old, "game.ini"), "saved")
+        Settings.Gamedir = old
+        Settings.Save()
+        Return old
+    End Function
 
     Private Shared Function ShowGamedir(ByVal pPath As String) As BrilaZo.frm_gamedir
         Dim gamedir As New BrilaZo.frm_gamedir()
