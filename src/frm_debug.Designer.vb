@@ -37,7 +37,7 @@ Partial Class frm_debug
         Me.lbl_unid = New System.Windows.Forms.Label()
         Me.cbx_hw = New System.Windows.Forms.ComboBox()
         Me.lbl_hw = New System.Windows.Forms.Label()
-        Me.cbx_fisrt = New System.Windows.Forms.ComboBox()
+        Me.cbx_first = New System.Windows.Forms.ComboBox()
         Me.lbl_first = New System.Windows.Forms.Label()
         Me.tp_log = New System.Windows.Forms.TabPage()
         Me.rtbx_log = New System.Windows.Forms.RichTextBox()
@@ -88,7 +88,7 @@ Partial Class frm_debug
         Me.tp_settings.Controls.Add(Me.lbl_unid)
         Me.tp_settings.Controls.Add(Me.cbx_hw)
         Me.tp_settings.Controls.Add(Me.lbl_hw)
-        Me.tp_settings.Controls.Add(Me.cbx_fisrt)
+        Me.tp_settings.Controls.Add(Me.cbx_first)
         Me.tp_settings.Controls.Add(Me.lbl_first)
         Me.tp_settings.Location = New System.Drawing.Point(4, 22)
         Me.tp_settings.Name = "tp_settings"
@@ -203,16 +203,16 @@ Partial Class frm_debug
         Me.lbl_hw.TabIndex = 2
         Me.lbl_hw.Text = "Send Hardware"
         '
-        'cbx_fisrt
+        'cbx_first
         '
-        Me.cbx_fisrt.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cbx_fisrt.FormattingEnabled = True
-        Me.cbx_fisrt.Items.AddRange(New Object() {"True", "False"})
-        Me.cbx_fisrt.Location = New System.Drawing.Point(102, 41)
-        Me.cbx_fisrt.MaxDropDownItems = 2
-        Me.cbx_fisrt.Name = "cbx_fisrt"
-        Me.cbx_fisrt.Size = New System.Drawing.Size(121, 21)
-        Me.cbx_fisrt.TabIndex = 1
+        Me.cbx_first.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cbx_first.FormattingEnabled = True
+        Me.cbx_first.Items.AddRange(New Object() {"True", "False"})
+        Me.cbx_first.Location = New System.Drawing.Point(102, 41)
+        Me.cbx_first.MaxDropDownItems = 2
+        Me.cbx_first.Name = "cbx_first"
+        Me.cbx_first.Size = New System.Drawing.Size(121, 21)
+        Me.cbx_first.TabIndex = 1
         '
         'lbl_first
         '
@@ -350,7 +350,7 @@ Partial Class frm_debug
     Friend WithEvents tp_network As System.Windows.Forms.TabPage
     Friend WithEvents tp_settings As System.Windows.Forms.TabPage
     Friend WithEvents rtbx_net_debug As System.Windows.Forms.RichTextBox
-    Friend WithEvents cbx_fisrt As System.Windows.Forms.ComboBox
+    Friend WithEvents cbx_first As System.Windows.Forms.ComboBox
     Friend WithEvents lbl_first As System.Windows.Forms.Label
     Friend WithEvents lbl_hw As System.Windows.Forms.Label
     Friend WithEvents cbx_hw As System.Windows.Forms.ComboBox

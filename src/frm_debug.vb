@@ -57,7 +57,7 @@ Public Class frm_debug
             tc_debug.TabPages.RemoveAt(0)
         Else
             'Load the UI with settings datas
-            LoadSettings(cbx_fisrt, My.Settings.FirstLaunch)
+            LoadSettings(cbx_first, My.Settings.FirstLaunch)
             tbx_unid.Text = My.Settings.Uid
         End If
     End Sub
@@ -103,8 +103,8 @@ Public Class frm_debug
 
 #Region "FL Change"
 
-    Private Sub cbx_fisrt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_fisrt.SelectedIndexChanged
-        My.Settings.FirstLaunch = convertToBool(cbx_fisrt.SelectedIndex)
+    Private Sub cbx_first_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbx_first.SelectedIndexChanged
+        My.Settings.FirstLaunch = convertToBool(cbx_first.SelectedIndex)
         My.Settings.Save()
     End Sub
 
@@ -267,7 +267,7 @@ Public Class frm_debug
 
     Private Sub bnt_refresh_Click(sender As Object, e As EventArgs) Handles bnt_refresh.Click
         'Load the UI with actual settings
-        LoadSettings(cbx_fisrt, My.Settings.FirstLaunch)
+        LoadSettings(cbx_first, My.Settings.FirstLaunch)
         tbx_unid.Text = My.Settings.Uid
     End Sub
 

@@ -92,9 +92,9 @@ Public Class DebugSettingsTests
         Settings.FirstLaunch = True
         Settings.Uid = "uid-1"
         Dim debug = OpenDebug(ShowMain("debug"))
-        Assert.Equal(0, debug.cbx_fisrt.SelectedIndex)
+        Assert.Equal(0, debug.cbx_first.SelectedIndex)
         Assert.Equal("uid-1", debug.tbx_unid.Text)
-        debug.cbx_fisrt.SelectedIndex = 1
+        debug.cbx_first.SelectedIndex = 1
         debug.tbx_unid.Text = "uid-2"
         Settings.Reload()
         Assert.False(Settings.FirstLaunch)
@@ -104,12 +104,12 @@ Public Class DebugSettingsTests
     <Fact>
     Public Sub Refresh_ReadsTheSavedSettingsBack()
         Dim debug = OpenDebug(ShowMain("debug"))
-        Assert.Equal(1, debug.cbx_fisrt.SelectedIndex)
+        Assert.Equal(1, debug.cbx_first.SelectedIndex)
         Settings.FirstLaunch = True
         Settings.Uid = "uid-3"
         Settings.Save()
         debug.bnt_refresh.PerformClick()
-        Assert.Equal(0, debug.cbx_fisrt.SelectedIndex)
+        Assert.Equal(0, debug.cbx_first.SelectedIndex)
         Assert.Equal("uid-3", debug.tbx_unid.Text)
     End Sub
 
