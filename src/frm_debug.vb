@@ -52,9 +52,7 @@ Public Class frm_debug
     Private Sub frm_debug_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'delete non-admin user to have the access
         If (asAdmin = False) Then
-            ' Tab 0 is Settings because it is added to tc_debug first, so this hides every setting
-            ' control from non-admins. Changing the tab order would hide a log tab instead.
-            tc_debug.TabPages.RemoveAt(0)
+            tc_debug.TabPages.Remove(tp_settings)
         Else
             'Load the UI with settings datas
             LoadSettings(cbx_first, My.Settings.FirstLaunch)
@@ -258,7 +256,7 @@ Public Class frm_debug
             End If
             c_main.c_logs_game = rtbx_gameInfos.Text
         Else
-            rtbx_log.Invoke(New frm_main.LogDebug(AddressOf c_main.txtGame), New Object() {pText})
+            rtbx_gameInfos.Invoke(New frm_main.LogDebug(AddressOf c_main.txtGame), New Object() {pText})
         End If
     End Sub
 #End Region
