@@ -32,10 +32,8 @@ Public Class IniFile
     ''' </summary>
     Public Function getValueByPattern(ByVal pName As String, ByVal pPattern As String, Optional ByVal pGroupMaster As Integer = 1, Optional ByVal pGroupSecond As Integer = 2) As String
         Dim readValue As String = ""
-        Dim oPattern As String
-        oPattern = pPattern
-        Debug.WriteLine(oPattern)
-        Dim oRegex As Regex = New Regex(oPattern)
+        Debug.WriteLine(pPattern)
+        Dim oRegex As Regex = New Regex(pPattern)
         For Each oMatch As Match In oRegex.Matches(c_alllines)
             If oMatch.Groups.Count >= pGroupMaster Then
                 If oMatch.Groups(1).Value = pName Then
@@ -55,10 +53,8 @@ Public Class IniFile
     ''' </summary>
     Public Function getValueByPattern(ByVal pPattern As String, Optional ByVal pMode As RegexOptions = RegexOptions.None) As String
         Dim readValue As String = ""
-        Dim oPattern As String
-        oPattern = pPattern
-        Debug.WriteLine(oPattern)
-        Dim oRegex As Regex = New Regex(oPattern, pMode)
+        Debug.WriteLine(pPattern)
+        Dim oRegex As Regex = New Regex(pPattern, pMode)
         For Each oMatch As Match In oRegex.Matches(c_alllines)
             readValue = oMatch.Groups(1).Value
         Next
@@ -73,10 +69,8 @@ Public Class IniFile
     ''' </summary>
     Public Function getTablesByPattern(ByVal pName As String, ByVal pPattern As String) As String()
         Dim readValues(0) As String
-        Dim oPattern As String = pPattern
-        Dim oRegex As Regex = New Regex(oPattern)
 
-        For Each oMatch As Match In Regex.Matches(c_alllines, oPattern)
+        For Each oMatch As Match In Regex.Matches(c_alllines, pPattern)
             If oMatch.Groups.Count >= 1 Then
                 If oMatch.Groups(1).Value = pName Then
                     'récupération des valeurs
@@ -159,17 +153,13 @@ Public Class IniFile
     ''' into Throttle=0.5. Returns True only if the text changed.
     ''' </summary>
     Public Function SetValueByPattern(ByVal pPattern As String, ByVal pSubPattern As String, ByVal pValue As String) As Boolean
-        '   n'a pas fonctionné..regex trop complexe
         'Throttle=0.100000
-        Dim returnBool As Boolean = False
-        Dim oPattern As String = pPattern
-        Dim oSubPattern As String = pSubPattern
         Dim oSubval As String
         Dim oFulllines As String = c_alllines
-        Dim oRegex As Regex = New Regex(oPattern)
+        Dim oRegex As Regex = New Regex(pPattern)
         Dim oVar As String = oRegex.Match(c_alllines).Value
 
-        Dim oSubRegex As Regex = New Regex(oSubPattern)
+        Dim oSubRegex As Regex = New Regex(pSubPattern)
         oSubval = oSubRegex.Replace(oVar, pValue)
 
         ' The matched text is reused as a pattern, so it is escaped to match literally.
@@ -178,13 +168,7 @@ Public Class IniFile
         Dim oSecRegex As Regex = New Regex(oSubvar)
         c_alllines = oSecRegex.Replace(c_alllines, oSubval)
 
-        If oFulllines = c_alllines Then
-            returnBool = False
-        Else
-            returnBool = True
-        End If
-
-        Return returnBool
+        Return oFulllines <> c_alllines
     End Function
 
     ''' <summary>
@@ -192,9 +176,6 @@ Public Class IniFile
     ''' key name.
     ''' </summary>
     Public Function SetKeyByPattern(ByVal pName As String, ByVal pValue As String) As Boolean
-        '   n'a pas fonctionné..regex trop complexe
-        'Throttle=0.100000
-        Dim returnBool As Boolean = False
         'Bindings=(Name="R",Command="RepairMode") 
         Dim oPattern As String = "Bindings=\(Name=""([A-Z]{1})"",Command=""" + pName + """\)"
         Dim oSubPattern As String
@@ -212,21 +193,12 @@ Public Class IniFile
         Dim oSecRegex As Regex = New Regex(oSubvar)
         c_alllines = oSecRegex.Replace(c_alllines, oSubval)
 
-        If oFulllines = c_alllines Then
-            returnBool = False
-        Else
-            returnBool = True
-        End If
-
-        Return returnBool
+        Return oFulllines <> c_alllines
     End Function
     ''' <summary>
     ''' Rebinds key pName to command pValue, keeping the key name.
     ''' </summary>
     Public Function SetKeyByName(ByVal pName As String, ByVal pValue As String) As Boolean
-        '   n'a pas fonctionné..regex trop complexe
-        'Throttle=0.100000
-        Dim returnBool As Boolean = False
         'Bindings=(Name="R",Command="RepairMode") 
         'Bindings=(Name="Throttle",Command="firefox_incrthrottle") 
         Dim oPattern As String = "Bindings=\(Name=""" + pName + """,Command=""([A-Za-z_]*)""\)"
@@ -245,13 +217,7 @@ Public Class IniFile
         Dim oSecRegex As Regex = New Regex(oSubvar)
         c_alllines = oSecRegex.Replace(c_alllines, oSubval)
 
-        If oFulllines = c_alllines Then
-            returnBool = False
-        Else
-            returnBool = True
-        End If
-
-        Return returnBool
+        Return oFulllines <> c_alllines
     End Function
 
     ''' <summary>
