@@ -44,7 +44,7 @@ Public Class cls_md5
             md5.TransformFinalBlock(New Byte() {}, 0, 0)
         End If
 
-        Return BitConverter.ToString(md5.Hash).Replace("-", "").ToUpper()
+        Return BitConverter.ToString(md5.Hash).Replace("-", "")
     End Function
 
     Private Function CreateMd5ForFile(ByVal filePath As String) As String
@@ -56,13 +56,11 @@ Public Class cls_md5
         fs.Close()
         Dim hash As Byte() = md5.Hash
         Dim sb As New System.Text.StringBuilder
-        Dim md5val As String
         For Each b As Byte In hash
             ' X2 gives two digits per byte, so the 16 bytes become 32 characters.
             sb.Append(String.Format("{0:X2}", b))
         Next
-        md5val = sb.ToString
-        Return md5val
+        Return sb.ToString
     End Function
 
 End Class

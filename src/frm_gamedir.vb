@@ -31,8 +31,7 @@ Public Class frm_gamedir
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bnt_browse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bnt_browse.Click
-        Dim result As DialogResult = GameDir_FB.ShowDialog
-        If result = Windows.Forms.DialogResult.OK Then
+        If GameDir_FB.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' A cancelled dialog leaves the textbox unchanged.
             tbx_gamedir.Text = GameDir_FB.SelectedPath
         End If

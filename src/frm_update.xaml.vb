@@ -90,8 +90,8 @@ Public Class frm_update
             process_infos.UseShellExecute = False
             process_infos.CreateNoWindow = True
 
-            process_infos.FileName = My.Application.Info.DirectoryPath & "\" & "Tools" & "\" & "updater" & ".exe"
-            process_infos.WorkingDirectory = My.Application.Info.DirectoryPath & "\" & "Tools"
+            process_infos.FileName = My.Application.Info.DirectoryPath & "\Tools\updater.exe"
+            process_infos.WorkingDirectory = My.Application.Info.DirectoryPath & "\Tools"
             process_infos.RedirectStandardOutput = True
             process_infos.RedirectStandardError = True
 
@@ -116,7 +116,7 @@ Public Class frm_update
             End If
 
             'check if exist 
-            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\" & "Tools" & "\" & "updater" & ".exe") = True Then
+            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\Tools\updater.exe") = True Then
 
                 'debug
                 Dim log_arguments As String = process_infos.Arguments
@@ -248,8 +248,8 @@ Public Class frm_update
                 My.Settings.Save()
 
                 'launch LANVANIA Launcher process
-                If System.IO.File.Exists(c_update_path & "\" & "BrilaZo" & ".exe") = True Then
-                    System.Diagnostics.Process.Start(c_update_path & "\" & "BrilaZo" & ".exe", args_app)
+                If System.IO.File.Exists(c_update_path & "\BrilaZo.exe") = True Then
+                    System.Diagnostics.Process.Start(c_update_path & "\BrilaZo.exe", args_app)
                 End If
 
                 'Shutdown
@@ -265,13 +265,13 @@ Public Class frm_update
 #Region "Save game Process Event"
 
     Private Sub process_outputdatareceived(ByVal sender As Object, ByVal e As DataReceivedEventArgs) Handles process_update.OutputDataReceived
-        If (e.Data IsNot Nothing AndAlso Not String.IsNullOrEmpty(e.Data)) Then
+        If Not String.IsNullOrEmpty(e.Data) Then
             process_analyse.Invoke(e.Data)
         End If
     End Sub
 
     Private Sub process_errordatareceived(ByVal sender As Object, ByVal e As DataReceivedEventArgs) Handles process_update.ErrorDataReceived
-        If (e.Data IsNot Nothing AndAlso Not String.IsNullOrEmpty(e.Data)) Then
+        If Not String.IsNullOrEmpty(e.Data) Then
             process_analyse.Invoke(e.Data)
         End If
     End Sub
